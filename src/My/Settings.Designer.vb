@@ -40,6 +40,16 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.更新後替換.My.MySettings
+            Get
+                Return Global.更新後替換.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
 
 Module 延遲
