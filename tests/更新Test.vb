@@ -6,10 +6,10 @@ Public Class 更新Test
         Dim root = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Dim app = Path.Combine(root, "日配"), home = Path.Combine(root, "home")
         Directory.CreateDirectory(app)
-        For Each file In Directory.GetFiles(AppContext.BaseDirectory)
-            IO.File.Copy(file, Path.Combine(app, Path.GetFileName(file)))
+        For Each name In Directory.GetFiles(AppContext.BaseDirectory)
+            File.Copy(name, Path.Combine(app, Path.GetFileName(name)))
         Next
-        IO.File.WriteAllText(Path.Combine(app, "日配.exe"), "old")
+        File.WriteAllText(Path.Combine(app, "日配.exe"), "old")
         Dim start As New ProcessStartInfo("mono", "更新後替換.exe") With {.WorkingDirectory = app, .UseShellExecute = False}
         start.EnvironmentVariables("HOME") = home
         start.EnvironmentVariables("MONO_IOMAP") = "all"
@@ -19,9 +19,9 @@ Public Class 更新Test
             Assert.Equal(0, run.ExitCode)
         End Using
         Assert.True(clock.Elapsed.TotalSeconds >= 6)
-        Assert.Equal("日配 更新版", IO.File.ReadAllText(Path.Combine(app, "資料", "版本.txt")).Trim())
-        Assert.Equal("日配 started", IO.File.ReadAllText(Path.Combine(app, "日配.log")).Trim())
-        Dim link = IO.File.ReadAllLines(Path.Combine(home, "Desktop", "日配.LNK"))
+        Assert.Equal("日配 更新版", File.ReadAllText(Path.Combine(app, "資料", "版本.txt")).Trim())
+        Assert.Equal("日配 started", File.ReadAllText(Path.Combine(app, "日配.log")).Trim())
+        Dim link = File.ReadAllLines(Path.Combine(home, "Desktop", "日配.LNK"))
         Dim exe = Path.Combine(Path.GetFileName(root), "日配") & "\日配.exe"
         Assert.Contains(link, Function(line) line.StartsWith("TargetPath=") AndAlso line.EndsWith(exe))
         Assert.Contains(link, Function(line) line.StartsWith("IconLocation=") AndAlso line.EndsWith(exe & ",0"))
