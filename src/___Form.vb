@@ -36,9 +36,8 @@ Public Class 主程式Form
         objLink.Save
     End Sub
     Private Sub 呼叫()
-        ' Waits at most 10 seconds for unrar; the shortcut and restart follow even if extraction
-        ' is still running.
-        Shell("unrar.exe x -o+ -r jp.rar ..", AppWinStyle.MinimizedFocus, True, 10000)
+        ' Waits until unrar has finished; the shortcut and restart follow the extraction.
+        Shell("unrar.exe x -o+ -r jp.rar ..", AppWinStyle.MinimizedFocus, True, -1)
         CreateShortCut(appPath, "日配.exe", "日配 By dralatix")
         Shell("日配.exe", AppWinStyle.NormalFocus, True, 10000)
     End Sub

@@ -10,6 +10,9 @@ Public Class 更新Test
             File.Copy(name, Path.Combine(app, Path.GetFileName(name)))
         Next
         File.WriteAllText(Path.Combine(app, "日配.exe"), "old")
+        ' An extraction that takes longer than ten seconds: 日配 starts only once it has ended.
+        File.Copy(Path.Combine(app, "unrar.exe"), Path.Combine(app, "unrar.sh"))
+        File.WriteAllText(Path.Combine(app, "unrar.exe"), "#!/bin/sh" & vbLf & "sleep 11" & vbLf & "exec ./unrar.sh ""$@""" & vbLf)
         Dim start As New ProcessStartInfo("mono", "更新後替換.exe") With {.WorkingDirectory = app, .UseShellExecute = False}
         start.EnvironmentVariables("HOME") = home
         start.EnvironmentVariables("MONO_IOMAP") = "all"
@@ -18,7 +21,7 @@ Public Class 更新Test
             Assert.True(run.WaitForExit(60000))
             Assert.Equal(0, run.ExitCode)
         End Using
-        Assert.True(clock.Elapsed.TotalSeconds >= 6)
+        Assert.True(clock.Elapsed.TotalSeconds >= 17)
         Assert.Equal("日配 更新版", File.ReadAllText(Path.Combine(app, "資料", "版本.txt")).Trim())
         Assert.Equal("日配 started", File.ReadAllText(Path.Combine(app, "日配.log")).Trim())
         Dim link = File.ReadAllLines(Path.Combine(home, "Desktop", "日配.LNK"))
