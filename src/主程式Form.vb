@@ -9,12 +9,10 @@ Public Class 主程式Form
     Dim appPath As String = Mid(Path.GetDirectoryName([Assembly].GetExecutingAssembly().GetName().CodeBase), 7)
     Private Sub 主程式Form_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         倒數Label.Visible = True
-        Dim dblSecs2 As Double
         ' Counts 5 down to 0, so six one-second waits.
         For i = 5 To 0 Step -1
-            倒數Label.Text = "等待日配完全關閉" & CStr(i) & "秒後開始"
-            dblSecs2 = 1
-            Delay(dblSecs2)
+            倒數Label.Text = "等待日配完全關閉" & i & "秒後開始"
+            Delay(1)
         Next i
         倒數Label.Visible = False
         呼叫()
