@@ -56,7 +56,6 @@ Module 延遲
     Public Sub Delay(ByRef dblSecs As Double)
         Const OneSec As Double = 1.1574074074074073E-05
         ' 這個時間中為一秒
-        Now.AddSeconds(OneSec)
         Dim dtmTarget As Date
         Dim dtmStart As Date
         dtmStart = Now.AddSeconds(OneSec)
